@@ -172,4 +172,8 @@ Public Class F_Zaiko_Jyoukyo
         Call SYSLOAD()
         Call ZaikoKeisan()
     End Sub
+
+    Private Sub ToolStripLabel1_Click(sender As Object, e As EventArgs) Handles ToolStripLabel1.Click
+        AboutBox1.ShowDialog()
+    End Sub
 End Class
