@@ -1,8 +1,6 @@
 Imports System.Reflection
 Imports System.Threading
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Runs a test on a UI thread of its own, as the program runs: the screens' default instances, a
 ''' fresh data folder in P5_Sys_HozonPath, background workers that complete on that thread, and
@@ -71,7 +69,7 @@ Public MustInherit Class UiTest
                     timer.Dispose()
                     done.Set()
                 End Sub)
-            done.Wait()
+            If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread is stuck in a dialog.")
         End Using
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.Empty(Unexpected)
@@ -87,9 +85,15 @@ Public MustInherit Class UiTest
 
     Private Sub Answer(sender As Object, e As EventArgs)
         Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If top Is Nothing Then LastAnswered = Nothing
         If top Is Nothing OrElse top Is LastAnswered Then Return
+        ' A default instance may be shown again at once, so the answer holds until it hides.
         LastAnswered = top
+        Dim hidden As EventHandler = Nothing
+        hidden = Sub()
+                     RemoveHandler top.VisibleChanged, hidden
+                     LastAnswered = Nothing
+                 End Sub
+        AddHandler top.VisibleChanged, hidden
         If Answers.Count = 0 Then
             Unexpected.Add(top.Text & ": " & String.Join(" / ", All(Of Label)(top).Select(Function(l) l.Text)))
             top.DialogResult = DialogResult.Cancel
@@ -128,7 +132,7 @@ Public MustInherit Class UiTest
 
     ''' <summary>Digits typed on the top row of the keyboard, then OK.</summary>
     Protected Shared Function Typed(digits As String) As Action(Of Form)
-        Return Keyed(digits.Select(Function(c) Keys.D0 + Val(c)))
+        Return Keyed(digits.Select(Function(c) CType(Keys.D0 + AscW(c) - AscW("0"c), Keys)))
     End Function
 
     ''' <summary>Fills the text box of an InputBox, or the file name of a file dialog, then presses.</summary>
