@@ -95,7 +95,7 @@ Public MustInherit Class UiTest
                  End Sub
         AddHandler top.VisibleChanged, hidden
         If Answers.Count = 0 Then
-            Unexpected.Add(top.Text & ": " & String.Join(" / ", All(Of Label)(top).Select(Function(l) l.Text)))
+            Unexpected.Add(top.Text & ": " & Message(top))
             top.DialogResult = DialogResult.Cancel
         Else
             Answers.Dequeue()(top)
@@ -106,6 +106,13 @@ Public MustInherit Class UiTest
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(Of T)(c).Concat(If(TypeOf c Is T, {CType(c, T)}, {})))
     End Function
 
+    ''' <summary>The text that a dialog shows: Mono's message box paints its own, the others have labels.</summary>
+    Private Shared Function Message(f As Form) As String
+        Dim painted As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If painted IsNot Nothing Then Return painted.GetValue(f)
+        Return String.Join(vbLf, All(Of Label)(f).Select(Function(l) l.Text))
+    End Function
+
     ''' <summary>Clicks the dialog's button that shows this text.</summary>
     Protected Shared Function Press(text As String) As Action(Of Form)
         Return Sub(f) All(Of Button)(f).First(Function(b) b.Text = text).PerformClick()
@@ -114,7 +121,7 @@ Public MustInherit Class UiTest
     ''' <summary>Also keeps the message that the dialog showed.</summary>
     Protected Shared Function Press(text As String, seen As List(Of String)) As Action(Of Form)
         Return Sub(f)
-                   seen.Add(String.Join(vbLf, All(Of Label)(f).Select(Function(l) l.Text)))
+                   seen.Add(Message(f))
                    Press(text)(f)
                End Sub
     End Function
