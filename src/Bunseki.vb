@@ -177,15 +177,15 @@ Public Class Bunseki
         '時間ごと
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)            '現在の時刻を取得
-            ' A new bucket starts only when the hour differs from the hour of the current bucket.
-            ' Rows are taken in file order. With 10:05, 10:40 and 11:02 on 3/4, the rows are "3/4
-            ' 10時" holding two sales and "3/4 11時" holding one.
-            If T_DATA.Hour <> N_DATA.Hour Then       '時が変わればT_DATAを取得時刻で更新し、新しい行を追加する
+            ' A new bucket starts when the month, day or hour of its label differs from the current
+            ' bucket's. Rows are taken in file order. With 10:05, 10:40 and 11:02 on 3/4, the rows
+            ' are "3/4 10時" holding two sales and "3/4 11時" holding one.
+            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Or T_DATA.Hour <> N_DATA.Hour Then       '時が変わればT_DATAを取得時刻で更新し、新しい行を追加する
                 T_DATA = N_DATA
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)
             End If
-            ' This branch covers a first transaction whose hour equals MinValue's hour 0, which
-            ' the check above does not catch. Without it there would be no row to add into.
+            ' This branch covers a first transaction at MinValue's January 1, hour 0, which the
+            ' check above does not catch. Without it there would be no row to add into.
             If Bunseki_TimeH.Rows.Count = 0 Then    'Bunseki_TimeHに一行もない場合
                 T_DATA = N_DATA            '現在の時刻を取得
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)     '最初の一行を追加
@@ -208,10 +208,10 @@ Public Class Bunseki
         Next
         '日ごと
         T_DATA = Nothing
-        ' Same bucketing as above, keyed on the day-of-month value only.
+        ' Same bucketing as above, keyed on the month and day of the label.
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)
-            If T_DATA.Day <> N_DATA.Day Then
+            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Then
                 T_DATA = N_DATA
                 Bunseki_TimeD.Rows.Add(T_DATA.Month & "/" & T_DATA.Day, 0, 0)
             End If
@@ -235,11 +235,10 @@ Public Class Bunseki
         Next
         '月ごと
         T_DATA = Nothing
-        ' Same bucketing, keyed on the month value only. The label carries the year, for example
-        ' "2013/4".
+        ' Same bucketing, keyed on the year and month of the label, for example "2013/4".
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)
-            If T_DATA.Month <> N_DATA.Month Then
+            If T_DATA.Year <> N_DATA.Year Or T_DATA.Month <> N_DATA.Month Then
                 T_DATA = N_DATA
                 Bunseki_TimeM.Rows.Add(T_DATA.Year & "/" & T_DATA.Month, 0, 0)
             End If
@@ -441,7 +440,8 @@ Public Class Bunseki
                         Exit For
                     Else
                         DT.Rows.Add(Bunseki_Urikin(i)(0), Bunseki_Urikin(i)(1), Bunseki_Urikin(i)(2))
-                        GT = GT + Bunseki_Urikin(i)(2)
+                        ' An unsold product has DBNull here and adds nothing.
+                        If Not IsDBNull(Bunseki_Urikin(i)(2)) Then GT = GT + Bunseki_Urikin(i)(2)
                     End If
                 Next
                 With Chart1
@@ -483,7 +483,7 @@ Public Class Bunseki
                         Exit For
                     Else
                         DT.Rows.Add(Bunseki_Uriko(i)(0), Bunseki_Uriko(i)(1), Bunseki_Uriko(i)(2))
-                        GT = GT + Bunseki_Uriko(i)(2)
+                        If Not IsDBNull(Bunseki_Uriko(i)(2)) Then GT = GT + Bunseki_Uriko(i)(2)
                     End If
                 Next
                 With Chart1
