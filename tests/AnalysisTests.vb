@@ -10,11 +10,7 @@ Public Class AnalysisTests
     End Sub
 
     Private Shared Function OpenAnalysis() As Bunseki
-        Forms.F_Main.Show()
-        Forms.F_Main.Button5.PerformClick()
-        Dim screen As Bunseki = Forms.Bunseki
-        WaitIdle(screen, Function() screen.Naiyou.Text = "売上金額で分析")
-        Return screen
+        Return OpenFromMenu(Of Bunseki)(Function(m) m.Button5, Function(s) s.Naiyou.Text = "売上金額で分析")
     End Function
 
     Private Shared Function Grid(screen As Bunseki) As String()

@@ -4,11 +4,7 @@ Public Class ProductTests
     Private Shared ReadOnly ThreeProducts As String() = {"""4901"",""りんご"",120,1", """4902"",""ばなな"",98,2", """4903"",""ぶどう"",450,2"}
 
     Private Shared Function OpenProducts() As F_EDIT_SD
-        Forms.F_Main.Show()
-        Forms.F_Main.Button1.PerformClick()
-        Dim screen As F_EDIT_SD = Forms.F_EDIT_SD
-        WaitIdle(screen, Function() screen.DataRepeater1.DataSource IsNot Nothing)
-        Return screen
+        Return OpenFromMenu(Of F_EDIT_SD)(Function(m) m.Button1, Function(s) s.DataRepeater1.DataSource IsNot Nothing)
     End Function
 
     Private Shared Function Rows(screen As F_EDIT_SD) As DataTable

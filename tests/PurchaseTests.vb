@@ -9,11 +9,7 @@ Public Class PurchaseTests
     End Sub
 
     Private Shared Function OpenPurchases() As F_Zaiko_Shiire
-        Forms.F_Main.Show()
-        Forms.F_Main.Button3.PerformClick()
-        Dim screen As F_Zaiko_Shiire = Forms.F_Zaiko_Shiire
-        WaitIdle(screen, Function() screen.DataRepeater1.DataSource IsNot Nothing)
-        Return screen
+        Return OpenFromMenu(Of F_Zaiko_Shiire)(Function(m) m.Button3, Function(s) s.DataRepeater1.DataSource IsNot Nothing)
     End Function
 
     Private Shared Function Codes(screen As F_Zaiko_Shiire) As IEnumerable(Of String)

@@ -9,10 +9,7 @@ Public Class StockTests
         WriteData(P5_Sys_FileType.ZSD, "#2026-03-01 09:00:00#,""4901"",80,10", "#2026-03-02 09:00:00#,""4902"",60,5", "#2026-03-03 09:00:00#,""4901"",80,5")
         Dim rows As String() = Nothing
         OnUi(Sub()
-                 Forms.F_Main.Show()
-                 Forms.F_Main.Button4.PerformClick()
-                 Dim screen As F_Zaiko_Jyoukyo = Forms.F_Zaiko_Jyoukyo
-                 WaitIdle(screen, Function() screen.DataGridView1.DataSource IsNot Nothing)
+                 Dim screen = OpenFromMenu(Of F_Zaiko_Jyoukyo)(Function(m) m.Button4, Function(s) s.DataGridView1.DataSource IsNot Nothing)
                  rows = CType(screen.DataGridView1.DataSource, DataTable).AsEnumerable().Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
              End Sub)
         Assert.Equal({"4901|りんご|15|5|10", "4902|ばなな|5|1|4", "4903|ぶどう|||"}, rows)

@@ -7,11 +7,7 @@ Public Class TransactionTests
         "3,#2026-03-05 10:20:00#,""4901"",""りんご"",120,2"}
 
     Private Shared Function OpenTransactions() As F_TD_EDIT
-        Forms.F_Main.Show()
-        Forms.F_Main.Button2.PerformClick()
-        Dim screen As F_TD_EDIT = Forms.F_TD_EDIT
-        WaitIdle(screen, Function() screen.DataRepeater1.DataSource IsNot Nothing)
-        Return screen
+        Return OpenFromMenu(Of F_TD_EDIT)(Function(m) m.Button2, Function(s) s.DataRepeater1.DataSource IsNot Nothing)
     End Function
 
     <Fact>

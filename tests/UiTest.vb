@@ -167,6 +167,15 @@ Public MustInherit Class UiTest
         WaitFor(Function() loaded() AndAlso screen.Enabled AndAlso Not Application.OpenForms.OfType(Of F_wait)().Any())
     End Sub
 
+    ''' <summary>Opens a screen from the main menu, as a user does, and waits until it has loaded.</summary>
+    Protected Shared Function OpenFromMenu(Of T As Form)(button As Func(Of F_Main, Button), loaded As Func(Of T, Boolean)) As T
+        Forms.F_Main.Show()
+        button(Forms.F_Main).PerformClick()
+        Dim screen As T = Application.OpenForms.OfType(Of T)().Single()
+        WaitIdle(screen, Function() loaded(screen))
+        Return screen
+    End Function
+
     Friend Shared Sub WriteData(kind As P5_Sys_FileType, ParamArray lines() As String)
         File.WriteAllLines(P5_Sys_GetPath(kind), lines)
     End Sub
