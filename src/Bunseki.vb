@@ -180,7 +180,7 @@ Public Class Bunseki
             ' A new bucket starts when the month, day or hour of its label differs from the current
             ' bucket's. Rows are taken in file order. With 10:05, 10:40 and 11:02 on 3/4, the rows
             ' are "3/4 10時" holding two sales and "3/4 11時" holding one.
-            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Or T_DATA.Hour <> N_DATA.Hour Then       '時が変わればT_DATAを取得時刻で更新し、新しい行を追加する
+            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Or T_DATA.Hour <> N_DATA.Hour Then       '月・日・時のどれかが変わればT_DATAを取得時刻で更新し、新しい行を追加する
                 T_DATA = N_DATA
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)
             End If
