@@ -145,9 +145,8 @@ Public Class F_Zaiko_Jyoukyo
 
         Zaiko = XTable
         Dim Add_Column_CalcZaiko As New DataColumn("計算在庫量", GetType(Int64))
-        ' Derived per row, e.g. 12 purchased minus 5 sold gives 7; if either count is empty the
-        ' result is empty too.
-        Add_Column_CalcZaiko.Expression = "仕入個数 - 売上個数"
+        ' Derived per row, e.g. 12 purchased minus 5 sold gives 7; an empty count counts as 0.
+        Add_Column_CalcZaiko.Expression = "ISNULL(仕入個数, 0) - ISNULL(売上個数, 0)"
         Zaiko.Columns.Add(Add_Column_CalcZaiko)
 
     End Sub
