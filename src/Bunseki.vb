@@ -120,10 +120,10 @@ Public Class Bunseki
     Private Sub SYSLOAD()
         ' Temporaries reused for every record of both files.
         Dim S_COD As String = ""        '一時：商品コード
-        Dim S_ID As String          '一時：グループナンバー
+        Dim S_ID As String          '一時：単価
         Dim S_NAM As String = ""        '一時：商品名
         S_ID = ""
-        Dim S_TUK As Integer = 0        '一時：単価
+        Dim S_TUK As Integer = 0        '一時：グループナンバー
         Dim T_NUM As Long          '一時：取引番号
         Dim T_DAT As DateTime          '一時：取引日時
         Dim T_TUK As Long          '一時：取引単価
@@ -135,32 +135,38 @@ Public Class Bunseki
         ' Input reads comma-separated fields in call order. Each product record must hold exactly
         ' four fields, or every later record is misread.
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.SD), OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, S_COD)
-            Input(1, S_NAM)
-            Input(1, S_ID)
-            Input(1, S_TUK)
-            SD.Rows.Add(S_COD, S_NAM, S_TUK)
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, S_COD)
+                Input(1, S_NAM)
+                Input(1, S_ID)
+                Input(1, S_TUK)
+                SD.Rows.Add(S_COD, S_NAM, S_TUK)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
 
         ' Each transaction record holds six fields in this order: number, date and time, code,
         ' name, unit price, quantity.
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.TD), OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, T_NUM)
-            Input(1, T_DAT)
-            Input(1, S_COD)
-            Input(1, S_NAM)
-            Input(1, T_TUK)
-            Input(1, T_KO)
-            TD.Rows.Add(T_NUM, T_DAT, S_COD, S_NAM, T_TUK, T_KO)
-            ' Amount is unit price times quantity. For example, 120 × 3 adds 360 to GTKIN and 3 to
-            ' GTKO.
-            GTKIN = GTKIN + (T_TUK * T_KO)
-            GTKO = GTKO + T_KO
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, T_NUM)
+                Input(1, T_DAT)
+                Input(1, S_COD)
+                Input(1, S_NAM)
+                Input(1, T_TUK)
+                Input(1, T_KO)
+                TD.Rows.Add(T_NUM, T_DAT, S_COD, S_NAM, T_TUK, T_KO)
+                ' Amount is unit price times quantity. For example, 120 × 3 adds 360 to GTKIN and 3 to
+                ' GTKO.
+                GTKIN = GTKIN + (T_TUK * T_KO)
+                GTKO = GTKO + T_KO
+            Loop
+        Finally
+            FileClose(1)
+        End Try
         'ステータスに情報を表示
         ToolStripStatusLabel2.Text = "[合計]   売上高 : " _
             & P5_Hyouji_Suchi(P5_HyoujiType.Kin, GTKIN) & "        売上個数 : " & P5_Hyouji_Suchi(P5_HyoujiType.Kosu, GTKO)
@@ -168,8 +174,8 @@ Public Class Bunseki
 
     '売上データを時間ごとに集計した後にトランザクションテーブルからBunseki_TimeHテーブルに移譲
     Private Sub URITIMESet()
-        ' Nothing gives DateTime.MinValue (January 1, hour 0), so the first comparison below is
-        ' against hour 0, day 1 or month 1.
+        ' Nothing gives DateTime.MinValue (year 1, January 1, hour 0), so the first comparison
+        ' below is against year 1, month 1, day 1 or hour 0.
         Dim T_DATA As DateTime = Nothing
         Dim N_DATA As DateTime
         Dim R_DATA As DataRow
@@ -177,15 +183,16 @@ Public Class Bunseki
         '時間ごと
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)            '現在の時刻を取得
-            ' A new bucket starts when the month, day or hour of its label differs from the current
-            ' bucket's. Rows are taken in file order. With 10:05, 10:40 and 11:02 on 3/4, the rows
-            ' are "3/4 10時" holding two sales and "3/4 11時" holding one.
-            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Or T_DATA.Hour <> N_DATA.Hour Then       '月・日・時のどれかが変わればT_DATAを取得時刻で更新し、新しい行を追加する
+            ' A new bucket starts when the year, month, day or hour differs from the current
+            ' bucket's; the label shows all but the year. Rows are taken in file order. With 10:05,
+            ' 10:40 and 11:02 on 3/4, the rows are "3/4 10時" holding two sales and "3/4 11時"
+            ' holding one.
+            If T_DATA.Year <> N_DATA.Year Or T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Or T_DATA.Hour <> N_DATA.Hour Then       '年・月・日・時のどれかが変わればT_DATAを取得時刻で更新し、新しい行を追加する
                 T_DATA = N_DATA
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)
             End If
-            ' This branch covers a first transaction at MinValue's January 1, hour 0, which the
-            ' check above does not catch. Without it there would be no row to add into.
+            ' This branch covers a first transaction at MinValue itself (year 1, January 1, hour 0),
+            ' which the check above does not catch. Without it there would be no row to add into.
             If Bunseki_TimeH.Rows.Count = 0 Then    'Bunseki_TimeHに一行もない場合
                 T_DATA = N_DATA            '現在の時刻を取得
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)     '最初の一行を追加
@@ -208,10 +215,10 @@ Public Class Bunseki
         Next
         '日ごと
         T_DATA = Nothing
-        ' Same bucketing as above, keyed on the month and day of the label.
+        ' Same bucketing as above, keyed on the date; the label shows its month and day.
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)
-            If T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Then
+            If T_DATA.Year <> N_DATA.Year Or T_DATA.Month <> N_DATA.Month Or T_DATA.Day <> N_DATA.Day Then
                 T_DATA = N_DATA
                 Bunseki_TimeD.Rows.Add(T_DATA.Month & "/" & T_DATA.Day, 0, 0)
             End If

@@ -73,40 +73,49 @@ Public Class F_Zaiko_Jyoukyo
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.SD), OpenMode.Input)
 
         ' Each product record holds four fields; only the first two are kept.
-        Do Until EOF(1)
-            Input(1, SDD)
-            Input(1, SDN)
-            Input(1, SDDummy)
-            Input(1, SDDummy)
-            SD.Rows.Add(SDD, SDN)
-        Loop
-        ' File number 1 is reused for each file, so it must be closed before the next open.
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, SDD)
+                Input(1, SDN)
+                Input(1, SDDummy)
+                Input(1, SDDummy)
+                SD.Rows.Add(SDD, SDN)
+            Loop
+        Finally
+            ' File number 1 is reused for each file, so it must be closed before the next open.
+            FileClose(1)
+        End Try
 
         '*** TD
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.TD), OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, TDR)
-            Input(1, ZDate)
-            Input(1, SDD)
-            Input(1, SDN)
-            Input(1, TKS)
-            Input(1, SSR)
-            TD.Rows.Add(TDR, ZDate, SDD, SDN, TKS, SSR)
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, TDR)
+                Input(1, ZDate)
+                Input(1, SDD)
+                Input(1, SDN)
+                Input(1, TKS)
+                Input(1, SSR)
+                TD.Rows.Add(TDR, ZDate, SDD, SDN, TKS, SSR)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
 
 
         '*** ZSD
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.ZSD), OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, ZDate)
-            Input(1, SDD)
-            Input(1, TKS)
-            Input(1, SSR)
-            ZSD.Rows.Add(ZDate, SDD, TKS, SSR)
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, ZDate)
+                Input(1, SDD)
+                Input(1, TKS)
+                Input(1, SSR)
+                ZSD.Rows.Add(ZDate, SDD, TKS, SSR)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
 
     End Sub
 
@@ -125,7 +134,7 @@ Public Class F_Zaiko_Jyoukyo
 
 
         For Each Drow As DataRow In DTable.Rows
-            Dim filter As String = String.Format("商品コード = '{0}'", Drow("商品コード"))
+            Dim filter As String = String.Format("商品コード = '{0}'", Replace(Drow("商品コード"), "'", "''"))
             ' SUM over no matching rows gives DBNull, so a product with no purchase records gets
             ' an empty purchase count.
             Drow("仕入個数") = ZSD.Compute("SUM(仕入個数)", filter)
@@ -139,7 +148,7 @@ Public Class F_Zaiko_Jyoukyo
         XTable.Columns.Add("売上個数", GetType(Int64))
 
         For Each Drow As DataRow In XTable.Rows
-            Dim Xfilter As String = String.Format("商品コード = '{0}'", Drow("商品コード"))
+            Dim Xfilter As String = String.Format("商品コード = '{0}'", Replace(Drow("商品コード"), "'", "''"))
             Drow("売上個数") = TD.Compute("SUM(売上個数)", Xfilter)
         Next
 
@@ -159,6 +168,7 @@ Public Class F_Zaiko_Jyoukyo
         Me.Enabled = True
         Me.Activate()
         F_wait.Close()
+        If e.Error IsNot Nothing Then MsgBox("読み込めませんでした。" & vbCrLf & e.Error.Message)
 
         ' Bound here on the UI thread, after DoWork has finished building the table.
         DataGridView1.DataSource = Zaiko

@@ -47,9 +47,11 @@ Public Class F_Zaiko_Shiire
         ' worker fills _dt.
         Me.Enabled = False
         F_wait.Show()
-        ' The repeater is unbound while rows are added on the worker thread. It is bound again in
-        ' BackgroundWorker1_RunWorkerCompleted.
+        ' The repeater is unbound while rows are added on the worker thread, and BeginLoadData holds
+        ' back the table's change events, so the bound labels are not updated from that thread.
+        ' Both are undone in BackgroundWorker1_RunWorkerCompleted.
         Me.DataRepeater1.DataSource = Nothing
+        _dt.BeginLoadData()
         BackgroundWorker1.RunWorkerAsync(P)
     End Sub
     Private Sub DT_SYOKIKA()
@@ -76,16 +78,19 @@ Public Class F_Zaiko_Shiire
         Dim YETC As String
         SD.Clear()
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.SD), OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, YCON)
-            Input(1, YNAM)
-            Input(1, YKAM)
-            ' Each product record has four fields. The fourth is read only to keep the following
-            ' reads aligned and is then dropped.
-            Input(1, YETC)
-            SD.Rows.Add(YCON, YNAM, YKAM)
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, YCON)
+                Input(1, YNAM)
+                Input(1, YKAM)
+                ' Each product record has four fields. The fourth is read only to keep the following
+                ' reads aligned and is then dropped.
+                Input(1, YETC)
+                SD.Rows.Add(YCON, YNAM, YKAM)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
     End Sub
     Private Sub DT_Hozon()
         If F_Save.ShowDialog = Windows.Forms.DialogResult.Yes Then
@@ -211,20 +216,25 @@ Public Class F_Zaiko_Shiire
         Dim YKON As Long
 
         FileOpen(1, e.Argument, OpenMode.Input)
-        Do Until EOF(1)
-            Input(1, YNOW)
-            Input(1, YCON)
-            Input(1, YKAM)
-            Input(1, YKON)
-            _dt.Rows.Add(YNOW, YCON, YKAM, YKON, Syoukai_SDINF(YCON))
-        Loop
-        FileClose(1)
+        Try
+            Do Until EOF(1)
+                Input(1, YNOW)
+                Input(1, YCON)
+                Input(1, YKAM)
+                Input(1, YKON)
+                _dt.Rows.Add(YNOW, YCON, YKAM, YKON, Syoukai_SDINF(YCON))
+            Loop
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        _dt.EndLoadData()
         Me.DataRepeater1.DataSource = _dt
         Me.Enabled = True
         F_wait.Close()
+        If e.Error IsNot Nothing Then MsgBox("読み込めませんでした。" & vbCrLf & e.Error.Message)
     End Sub
 
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
@@ -235,25 +245,32 @@ Public Class F_Zaiko_Shiire
         P5_Sys_Create(P5_Sys_GetPath(P5_Sys_FileType.ZSD))
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.ZSD), OpenMode.Output)
 
-        For i As Long = 0 To _dt.Rows.Count - 1
-            ' Fields 0 to 2 are written with a trailing comma. WriteLine on field 3 ends the
-            ' record, giving one purchase per line.
-            For j As Integer = 0 To 3
-                If j = 3 Then
-                    WriteLine(1, _dt.AsEnumerable()(i)(j))
-                Else
-                    Write(1, _dt.AsEnumerable()(i)(j))
-                End If
+        Try
+            For i As Long = 0 To _dt.Rows.Count - 1
+                ' Fields 0 to 2 are written with a trailing comma. WriteLine on field 3 ends the
+                ' record, giving one purchase per line.
+                For j As Integer = 0 To 3
+                    If j = 3 Then
+                        WriteLine(1, _dt.AsEnumerable()(i)(j))
+                    Else
+                        Write(1, _dt.AsEnumerable()(i)(j))
+                    End If
+                Next
             Next
-        Next
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
 
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
         Me.Enabled = True
         F_wait.Close()
-        MsgBox("保存しました。")
+        If e.Error IsNot Nothing Then
+            MsgBox("保存できませんでした。" & vbCrLf & e.Error.Message)
+        Else
+            MsgBox("保存しました。")
+        End If
     End Sub
 
     Private Sub ToolStripLabel1_Click(sender As Object, e As EventArgs) Handles ToolStripLabel1.Click

@@ -107,15 +107,16 @@ Public Class AnalysisTests
                   "2,#2026-03-04 10:40:00#,""1"",""P1"",100,2",
                   "3,#2026-03-05 10:20:00#,""1"",""P1"",100,1",
                   "4,#2026-04-05 11:00:00#,""1"",""P1"",100,1",
-                  "5,#2027-04-05 12:00:00#,""1"",""P1"",100,1")
+                  "5,#2026-04-05 12:00:00#,""1"",""P1"",100,1",
+                  "6,#2027-04-05 12:00:00#,""1"",""P1"",100,1")
         OnUi(Sub()
                  Dim screen = OpenAnalysis()
                  screen.時間毎ToolStripMenuItem.PerformClick()
-                 Assert.Equal({"3/4 10時|300|3", "3/5 10時|100|1", "4/5 11時|100|1", "4/5 12時|100|1"}, Grid(screen))
+                 Assert.Equal({"3/4 10時|300|3", "3/5 10時|100|1", "4/5 11時|100|1", "4/5 12時|100|1", "4/5 12時|100|1"}, Grid(screen))
                  screen.日毎ToolStripMenuItem.PerformClick()
-                 Assert.Equal({"3/4|300|3", "3/5|100|1", "4/5|200|2"}, Grid(screen))
+                 Assert.Equal({"3/4|300|3", "3/5|100|1", "4/5|200|2", "4/5|100|1"}, Grid(screen))
                  screen.ヶ月毎ToolStripMenuItem.PerformClick()
-                 Assert.Equal({"2026/3|400|4", "2026/4|100|1", "2027/4|100|1"}, Grid(screen))
+                 Assert.Equal({"2026/3|400|4", "2026/4|200|2", "2027/4|100|1"}, Grid(screen))
              End Sub)
     End Sub
 End Class

@@ -38,6 +38,23 @@ Public Class MainMenuTests
     End Sub
 
     <Fact>
+    Public Sub AScreenThatCannotReadTheProductFileClosesItAgain()
+        WriteData(P5_Sys_FileType.SD, """4901"",""りんご"",120,1", """4902"",""ばなな""")
+        ' The purchases screen closes itself when its Load fails, and asks first as on every close.
+        Reply(Press("Yes"))
+        OnUi(Sub()
+                 For Each button As Func(Of F_Main, Button) In {Function(m As F_Main) m.Button3, Function(m As F_Main) m.Button4, Function(m As F_Main) m.Button5}
+                     Forms.F_Main.Show()
+                     Try
+                         button(Forms.F_Main).PerformClick()
+                     Catch ex As EndOfStreamException
+                     End Try
+                     File.Open(P5_Sys_GetPath(P5_Sys_FileType.SD), FileMode.Open, FileAccess.Write, FileShare.None).Dispose()
+                 Next
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CopyrightLabelOpensTheAboutBox()
         Dim seen As New List(Of String)
         Reply(Press("OK", seen))

@@ -19,7 +19,9 @@ Public Class PurchaseTests
     <Fact>
     Public Sub ShowsEachPurchaseWithTheNameAndPriceOfItsProduct()
         OnUi(Sub()
+                 Dim offUi = ChangedOffUi(Forms.F_Zaiko_Shiire.Label11)
                  Dim screen = OpenPurchases()
+                 Assert.False(offUi())
                  Assert.Equal({"4901", "商品名：りんご    設定売価:120", "80", "10"}, {screen.Label11.Text, screen.Label8.Text, screen.Label5.Text, screen.Label6.Text})
                  screen.DataRepeater1.CurrentItemIndex = 1
                  Assert.Equal("商品名：ばなな    設定売価:98", screen.Label8.Text)
@@ -64,6 +66,26 @@ Public Class PurchaseTests
                  screen.すべて削除するToolStripMenuItem.PerformClick()
                  Assert.Empty(Codes(screen))
              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatCannotBeReadOrWrittenIsSaid()
+        WriteData(P5_Sys_FileType.ZSD, TwoPurchases(0), "#2026-03-02 09:00:00#,""4902""")
+        Dim seen As New List(Of String)
+        Reply(Press("OK", seen), Press("はい"), Press("OK", seen), Press("はい"), Press("OK", seen))
+        OnUi(Sub()
+                 Dim screen = OpenPurchases()
+                 Assert.Equal({"4901"}, Codes(screen))
+                 screen.ToolStripButton2.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 2)
+                 File.Delete(P5_Sys_GetPath(P5_Sys_FileType.ZSD))
+                 Directory.CreateDirectory(P5_Sys_GetPath(P5_Sys_FileType.ZSD))
+                 screen.ToolStripButton2.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 3)
+             End Sub)
+        Assert.StartsWith("読み込めませんでした。", seen(0))
+        Assert.Equal("保存しました。", seen(1))
+        Assert.StartsWith("保存できませんでした。", seen(2))
     End Sub
 
     <Fact>

@@ -176,6 +176,14 @@ Public MustInherit Class UiTest
         Return screen
     End Function
 
+    ''' <summary>Tells afterwards whether the control's text was ever changed off this thread.</summary>
+    Protected Shared Function ChangedOffUi(control As Control) As Func(Of Boolean)
+        Dim ui As Thread = Thread.CurrentThread
+        Dim off As Boolean
+        AddHandler control.TextChanged, Sub() off = off OrElse Thread.CurrentThread IsNot ui
+        Return Function() off
+    End Function
+
     Friend Shared Sub WriteData(kind As P5_Sys_FileType, ParamArray lines() As String)
         File.WriteAllLines(P5_Sys_GetPath(kind), lines)
     End Sub
