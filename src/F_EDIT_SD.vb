@@ -25,9 +25,11 @@ Public Class F_EDIT_SD
             ' The form stays disabled until RunWorkerCompleted enables it again.
             Me.Enabled = False
             F_wait.Show()
-            ' The repeater is unbound while the worker refills SD and is bound again in
-            ' RunWorkerCompleted.
+            ' The repeater is unbound while the worker refills SD, and BeginLoadData holds back
+            ' SD's change events so that the bound controls are not updated from that thread.
+            ' Both are undone in RunWorkerCompleted.
             DataRepeater1.DataSource = Nothing
+            SD.BeginLoadData()
             BackgroundWorker1.RunWorkerAsync(OpenPath)
         End If
     End Sub
@@ -245,26 +247,30 @@ Public Class F_EDIT_SD
 
         '読み込み開始
         FileOpen(1, e.Argument, OpenMode.Input)
-        '初期化
-        SD_Syokika()
+        Try
+            '初期化
+            SD_Syokika()
 
-        ' Each record is four fields read in the order the save worker writes them: code, name,
-        ' price, group number.
-        Do Until EOF(1) = True
-            Input(1, SDLine(0))
-            Input(1, SDLine(1))
-            Input(1, SDLine(2))
-            Input(1, SDLine(3))
-            'リスト追加
-            SD.Rows.Add(SDLine(0), SDLine(1), SDLine(2), Val(SDLine(3)))
-        Loop
-        FileClose(1)
+            ' Each record is four fields read in the order the save worker writes them: code, name,
+            ' price, group number.
+            Do Until EOF(1) = True
+                Input(1, SDLine(0))
+                Input(1, SDLine(1))
+                Input(1, SDLine(2))
+                Input(1, SDLine(3))
+                'リスト追加
+                SD.Rows.Add(SDLine(0), SDLine(1), SDLine(2), Val(SDLine(3)))
+            Loop
+        Finally
+            FileClose(1)
+        End Try
 
 
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         'データのバインド
+        SD.EndLoadData()
         DataRepeater1.DataSource = SD
         'SD用
         ToolStripStatusLabel1.Text = "登録件数: " & SD.Rows.Count & "件"
@@ -275,6 +281,7 @@ Public Class F_EDIT_SD
         Me.Enabled = True
         Me.Activate()
         F_wait.Close()
+        If e.Error IsNot Nothing Then MsgBox("読み込めませんでした。" & vbCrLf & e.Error.Message)
 
     End Sub
 
@@ -289,6 +296,7 @@ Public Class F_EDIT_SD
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         If SD_ErrorCheck() <> 0 Then 'エラーあり
             MsgBox("エラー箇所を修正してから保存しなおしてください。")
+            e.Cancel = True
             Exit Sub
         End If
 
@@ -296,16 +304,19 @@ Public Class F_EDIT_SD
         FileOpen(1, P5_Sys_GetPath(P5_Sys_FileType.SD), OpenMode.Output)
         ' Write separates fields with commas and WriteLine ends the record, so each row becomes
         ' one line that the four Input calls in the loader read back.
-        For RowInc As Integer = 0 To SD.Rows.Count - 1 '行
-            For ColumnInc As Integer = 0 To 3 '列
-                If ColumnInc <> 3 Then 'Ba(1～2列目)
-                    Write(1, SD(RowInc)(ColumnInc))
-                Else '3(N列目)
-                    WriteLine(1, SD(RowInc)(ColumnInc))
-                End If
+        Try
+            For RowInc As Integer = 0 To SD.Rows.Count - 1 '行
+                For ColumnInc As Integer = 0 To 3 '列
+                    If ColumnInc <> 3 Then 'Ba(1～2列目)
+                        Write(1, SD(RowInc)(ColumnInc))
+                    Else '3(N列目)
+                        WriteLine(1, SD(RowInc)(ColumnInc))
+                    End If
+                Next
             Next
-        Next
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
 
     End Sub
 
@@ -315,7 +326,11 @@ Public Class F_EDIT_SD
         Me.Activate()
         F_wait.Close()
 
-        MsgBox("商品情報を保存しました。")
+        If e.Error IsNot Nothing Then
+            MsgBox("保存できませんでした。" & vbCrLf & e.Error.Message)
+        ElseIf Not e.Cancelled Then
+            MsgBox("商品情報を保存しました。")
+        End If
     End Sub
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -70,17 +70,20 @@ Public Class F_TD_EDIT
         ' The number is parsed as Long and stored as text, so "0012" in the file shows and matches
         ' as "12".
         Dim tmpTID As Long
-        Do Until EOF(1)
-            Input(1, tmpTID)
-            Input(1, tmpDateTime)
-            Input(1, tmpProCode)
-            Input(1, tmpProName)
-            Input(1, tmpTanka)
-            Input(1, tmpKosu)
+        Try
+            Do Until EOF(1)
+                Input(1, tmpTID)
+                Input(1, tmpDateTime)
+                Input(1, tmpProCode)
+                Input(1, tmpProName)
+                Input(1, tmpTanka)
+                Input(1, tmpKosu)
 
-            TD.Rows.Add(tmpTID, tmpDateTime, tmpProCode, tmpProName, tmpTanka, tmpKosu)
-        Loop
-        FileClose(1)
+                TD.Rows.Add(tmpTID, tmpDateTime, tmpProCode, tmpProName, tmpTanka, tmpKosu)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
     Private Sub F_TD_EDIT_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -91,18 +94,22 @@ Public Class F_TD_EDIT
         Me.Enabled = False
         F_wait.Show()
 
-        ' The repeater is detached while the worker thread fills TD, and it is rebound only in
-        ' RunWorkerCompleted.
+        ' The repeater is detached while the worker thread fills TD, and BeginLoadData holds back
+        ' TD's change events so that the bound labels are not updated from that thread. Both are
+        ' undone only in RunWorkerCompleted.
         DataRepeater1.DataSource = Nothing
+        TD.BeginLoadData()
 
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        TD.EndLoadData()
         DataRepeater1.DataSource = TD
         Me.Enabled = True
         Me.Activate()
         F_wait.Close()
+        If e.Error IsNot Nothing Then MsgBox("読み込めませんでした。" & vbCrLf & e.Error.Message)
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
@@ -157,32 +164,38 @@ Public Class F_TD_EDIT
         Dim tmpTanka As Long
         Dim tmpKosu As Long
 
-        For i As Long = 0 To TD.Rows.Count - 1 Step 1
-            ' Fields are written in column order 0 to 5, matching the Input order of the load.
-            tmpTID = TD(i).Item(0)
-            tmpDateTime = TD(i).Item(1)
-            tmpPronameTo = TD(i).Item(2)
-            tmpProcode = TD(i).Item(3)
-            tmpTanka = TD(i).Item(4)
-            tmpKosu = TD(i).Item(5)
+        Try
+            For i As Long = 0 To TD.Rows.Count - 1 Step 1
+                ' Fields are written in column order 0 to 5, matching the Input order of the load.
+                tmpTID = TD(i).Item(0)
+                tmpDateTime = TD(i).Item(1)
+                tmpPronameTo = TD(i).Item(2)
+                tmpProcode = TD(i).Item(3)
+                tmpTanka = TD(i).Item(4)
+                tmpKosu = TD(i).Item(5)
 
-            Write(1, tmpTID)
-            Write(1, tmpDateTime)
-            Write(1, tmpPronameTo)
-            Write(1, tmpProcode)
-            Write(1, tmpTanka)
-            WriteLine(1, tmpKosu)
+                Write(1, tmpTID)
+                Write(1, tmpDateTime)
+                Write(1, tmpPronameTo)
+                Write(1, tmpProcode)
+                Write(1, tmpTanka)
+                WriteLine(1, tmpKosu)
 
-        Next
-
-        FileClose(1)
+            Next
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
         Me.Enabled = True
         Me.Activate()
         F_wait.Close()
-        MsgBox("保存しました。")
+        If e.Error IsNot Nothing Then
+            MsgBox("保存できませんでした。" & vbCrLf & e.Error.Message)
+        Else
+            MsgBox("保存しました。")
+        End If
     End Sub
 
     Private Sub ToolStripLabel1_Click(sender As Object, e As EventArgs) Handles ToolStripLabel1.Click

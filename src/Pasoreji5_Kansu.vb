@@ -113,6 +113,7 @@ Module Pasoreji5_Kansu
         P5_ReturnChar = ""
 
         Dim DR As DialogResult = Focom.ShowDialog '呼び出し
+        Focom.Dispose()
         If DR = Windows.Forms.DialogResult.OK Then
             YOR.D_YN = True
             YOR.D_Str = P5_ReturnChar

@@ -15,7 +15,9 @@ Public Class ProductTests
     Public Sub ShowsTheProductsOfTheFileOneAtATime()
         WriteData(P5_Sys_FileType.SD, ThreeProducts)
         OnUi(Sub()
+                 Dim offUi = ChangedOffUi(Forms.F_EDIT_SD.Label1)
                  Dim screen = OpenProducts()
+                 Assert.False(offUi())
                  Assert.Equal("登録件数: 3件", screen.ToolStripStatusLabel1.Text)
                  Assert.Equal({"4901", "りんご", "120", "1"}, {screen.Label1.Text, screen.TextBox1.Text, screen.TextBox2.Text, screen.NumericUpDown1.Value.ToString})
                  screen.DataRepeater1.CurrentItemIndex = 2
@@ -71,6 +73,26 @@ Public Class ProductTests
                  screen.すべて削除するToolStripMenuItem.PerformClick()
                  Assert.Equal(0, Rows(screen).Rows.Count)
              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatCannotBeReadOrWrittenIsSaid()
+        WriteData(P5_Sys_FileType.SD, ThreeProducts(0), """4902"",""ばなな""")
+        Dim seen As New List(Of String)
+        Reply(Press("OK", seen), Press("はい"), Press("OK", seen), Press("はい"), Press("OK", seen))
+        OnUi(Sub()
+                 Dim screen = OpenProducts()
+                 Assert.Equal("登録件数: 1件", screen.ToolStripStatusLabel1.Text)
+                 screen.ToolStripButton3.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 2)
+                 File.Delete(P5_Sys_GetPath(P5_Sys_FileType.SD))
+                 Directory.CreateDirectory(P5_Sys_GetPath(P5_Sys_FileType.SD))
+                 screen.ToolStripButton3.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 3)
+             End Sub)
+        Assert.StartsWith("読み込めませんでした。", seen(0))
+        Assert.Equal("商品情報を保存しました。", seen(1))
+        Assert.StartsWith("保存できませんでした。", seen(2))
     End Sub
 
     <Fact>

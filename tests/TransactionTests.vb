@@ -14,7 +14,9 @@ Public Class TransactionTests
     Public Sub ShowsTheTransactionsOfTheFileOneAtATime()
         WriteData(P5_Sys_FileType.TD, ThreeSales)
         OnUi(Sub()
+                 Dim offUi = ChangedOffUi(Forms.F_TD_EDIT.Label7)
                  Dim screen = OpenTransactions()
+                 Assert.False(offUi())
                  Assert.Equal(3, CType(screen.DataRepeater1.DataSource, DataTable).Rows.Count)
                  Assert.Equal({"1", "4901", "りんご", "120", "3"}, {screen.Label7.Text, screen.Label9.Text, screen.Label10.Text, screen.Label11.Text, screen.Label12.Text})
                  Assert.Equal(#3/4/2026 10:05:00 AM#.ToString, screen.Label8.Text)
@@ -67,5 +69,25 @@ Public Class TransactionTests
                  Assert.Equal(0, CType(screen.DataRepeater1.DataSource, DataTable).Rows.Count)
              End Sub)
         Assert.Equal(ThreeSales, ReadData(P5_Sys_FileType.TD))
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatCannotBeReadOrWrittenIsSaid()
+        WriteData(P5_Sys_FileType.TD, ThreeSales(0), "2,#2026-03-04 10:40:00#,""4902""")
+        Dim seen As New List(Of String)
+        Reply(Press("OK", seen), Press("はい"), Press("OK", seen), Press("はい"), Press("OK", seen))
+        OnUi(Sub()
+                 Dim screen = OpenTransactions()
+                 Assert.Equal(1, CType(screen.DataRepeater1.DataSource, DataTable).Rows.Count)
+                 screen.ToolStripButton2.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 2)
+                 File.Delete(P5_Sys_GetPath(P5_Sys_FileType.TD))
+                 Directory.CreateDirectory(P5_Sys_GetPath(P5_Sys_FileType.TD))
+                 screen.ToolStripButton2.PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 3)
+             End Sub)
+        Assert.StartsWith("読み込めませんでした。", seen(0))
+        Assert.Equal("保存しました。", seen(1))
+        Assert.StartsWith("保存できませんでした。", seen(2))
     End Sub
 End Class
