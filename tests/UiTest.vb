@@ -184,6 +184,26 @@ Public MustInherit Class UiTest
         Return Function() off
     End Function
 
+    ''' <summary>
+    ''' Opens the screen on its data file, which the test has cut short, saves what was read, then
+    ''' saves again with a folder where the file was. Returns the three messages that follow.
+    ''' </summary>
+    Friend Function SaveAfterAFailedLoad(Of T As Form)(kind As P5_Sys_FileType, open As Func(Of T), read As Action(Of T), save As Func(Of T, ToolStripButton)) As List(Of String)
+        Dim seen As New List(Of String)
+        Reply(Press("OK", seen), Press("はい"), Press("OK", seen), Press("はい"), Press("OK", seen))
+        OnUi(Sub()
+                 Dim screen As T = open()
+                 read(screen)
+                 save(screen).PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 2)
+                 File.Delete(P5_Sys_GetPath(kind))
+                 Directory.CreateDirectory(P5_Sys_GetPath(kind))
+                 save(screen).PerformClick()
+                 WaitIdle(screen, Function() seen.Count = 3)
+             End Sub)
+        Return seen
+    End Function
+
     Friend Shared Sub WriteData(kind As P5_Sys_FileType, ParamArray lines() As String)
         File.WriteAllLines(P5_Sys_GetPath(kind), lines)
     End Sub
