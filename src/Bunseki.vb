@@ -179,7 +179,6 @@ Public Class Bunseki
         Dim T_DATA As DateTime = Nothing
         Dim N_DATA As DateTime
         Dim R_DATA As DataRow
-        Dim FR As Integer
         '時間ごと
         For L As Long = 0 To TD.Rows.Count - 1
             N_DATA = TD(L)(1)            '現在の時刻を取得
@@ -197,20 +196,14 @@ Public Class Bunseki
                 T_DATA = N_DATA            '現在の時刻を取得
                 Bunseki_TimeH.Rows.Add(T_DATA.Month & "/" & T_DATA.Day & " " & T_DATA.Hour & "時", 0, 0)     '最初の一行を追加
                 R_DATA = Bunseki_TimeH(Bunseki_TimeH.Rows.Count - 1)
-                FR = 1
                 ' Column 1 collects amount (price × quantity) and column 2 collects quantity. For
                 ' example, 200 × 2 adds 400 and 2.
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)     '単価×個数
-                R_DATA = Bunseki_TimeH(Bunseki_TimeH.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)                           '個数
+                R_DATA(1) += TD(L)(4) * TD(L)(5)     '単価×個数
+                R_DATA(2) += TD(L)(5)                           '個数
             Else
                 R_DATA = Bunseki_TimeH(Bunseki_TimeH.Rows.Count - 1)
-                FR = 1
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)
-                R_DATA = Bunseki_TimeH(Bunseki_TimeH.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)
+                R_DATA(1) += TD(L)(4) * TD(L)(5)
+                R_DATA(2) += TD(L)(5)
             End If
         Next
         '日ごと
@@ -226,18 +219,12 @@ Public Class Bunseki
                 T_DATA = N_DATA
                 Bunseki_TimeD.Rows.Add(T_DATA.Month & "/" & T_DATA.Day, 0, 0)
                 R_DATA = Bunseki_TimeD(Bunseki_TimeD.Rows.Count - 1)
-                FR = 1
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)
-                R_DATA = Bunseki_TimeD(Bunseki_TimeD.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)                           '個数
+                R_DATA(1) += TD(L)(4) * TD(L)(5)
+                R_DATA(2) += TD(L)(5)                           '個数
             Else
                 R_DATA = Bunseki_TimeD(Bunseki_TimeD.Rows.Count - 1)
-                FR = 1
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)
-                R_DATA = Bunseki_TimeD(Bunseki_TimeD.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)
+                R_DATA(1) += TD(L)(4) * TD(L)(5)
+                R_DATA(2) += TD(L)(5)
             End If
         Next
         '月ごと
@@ -253,18 +240,12 @@ Public Class Bunseki
                 T_DATA = N_DATA
                 Bunseki_TimeM.Rows.Add(T_DATA.Year & "/" & T_DATA.Month, 0, 0)
                 R_DATA = Bunseki_TimeM(Bunseki_TimeM.Rows.Count - 1)
-                FR = 1
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)
-                R_DATA = Bunseki_TimeM(Bunseki_TimeM.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)
+                R_DATA(1) += TD(L)(4) * TD(L)(5)
+                R_DATA(2) += TD(L)(5)
             Else
                 R_DATA = Bunseki_TimeM(Bunseki_TimeM.Rows.Count - 1)
-                FR = 1
-                R_DATA(FR) += TD(L)(4) * TD(L)(5)
-                R_DATA = Bunseki_TimeM(Bunseki_TimeM.Rows.Count - 1)
-                FR = 2
-                R_DATA(FR) += TD(L)(5)
+                R_DATA(1) += TD(L)(4) * TD(L)(5)
+                R_DATA(2) += TD(L)(5)
             End If
         Next
     End Sub
