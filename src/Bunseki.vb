@@ -120,10 +120,9 @@ Public Class Bunseki
     Private Sub SYSLOAD()
         ' Temporaries reused for every record of both files.
         Dim S_COD As String = ""        '一時：商品コード
-        Dim S_ID As String          '一時：単価
+        Dim S_TUK As String = ""        '一時：単価
         Dim S_NAM As String = ""        '一時：商品名
-        S_ID = ""
-        Dim S_TUK As Integer = 0        '一時：グループナンバー
+        Dim S_GNO As Integer = 0        '一時：グループナンバー
         Dim T_NUM As Long          '一時：取引番号
         Dim T_DAT As DateTime          '一時：取引日時
         Dim T_TUK As Long          '一時：取引単価
@@ -139,9 +138,9 @@ Public Class Bunseki
             Do Until EOF(1)
                 Input(1, S_COD)
                 Input(1, S_NAM)
-                Input(1, S_ID)
                 Input(1, S_TUK)
-                SD.Rows.Add(S_COD, S_NAM, S_TUK)
+                Input(1, S_GNO)
+                SD.Rows.Add(S_COD, S_NAM, S_GNO)
             Loop
         Finally
             FileClose(1)
