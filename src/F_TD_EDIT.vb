@@ -159,8 +159,8 @@ Public Class F_TD_EDIT
 
         Dim tmpTID As Long
         Dim tmpDateTime As Date
-        Dim tmpPronameTo As String
-        Dim tmpProcode As String
+        Dim tmpProCode As String
+        Dim tmpProName As String
         Dim tmpTanka As Long
         Dim tmpKosu As Long
 
@@ -169,15 +169,15 @@ Public Class F_TD_EDIT
                 ' Fields are written in column order 0 to 5, matching the Input order of the load.
                 tmpTID = TD(i).Item(0)
                 tmpDateTime = TD(i).Item(1)
-                tmpPronameTo = TD(i).Item(2)
-                tmpProcode = TD(i).Item(3)
+                tmpProCode = TD(i).Item(2)
+                tmpProName = TD(i).Item(3)
                 tmpTanka = TD(i).Item(4)
                 tmpKosu = TD(i).Item(5)
 
                 Write(1, tmpTID)
                 Write(1, tmpDateTime)
-                Write(1, tmpPronameTo)
-                Write(1, tmpProcode)
+                Write(1, tmpProCode)
+                Write(1, tmpProName)
                 Write(1, tmpTanka)
                 WriteLine(1, tmpKosu)
 
