@@ -141,9 +141,8 @@ Module Pasoreji5_Kansu
 
         DR = F_SCOINPUTBOX.ShowDialog
 
-        ' 1 is the integer value of DialogResult.OK. Cancel and every other result return D_YN
-        ' = False.
-        If DR = 1 Then
+        ' Cancel and every other result return D_YN = False.
+        If DR = DialogResult.OK Then
             ' OK with nothing entered is treated the same as a cancel.
             If P5_ReturnChar = "" Then
                 Return YOR
@@ -173,7 +172,7 @@ Module Pasoreji5_Kansu
 
         DR = F_KININPUTBOX.ShowDialog
 
-        If DR = 1 Then
+        If DR = DialogResult.OK Then
             If P5_ReturnChar = "" Then
                 Return YOR
             Else
@@ -204,7 +203,7 @@ Module Pasoreji5_Kansu
 
         DR = F_KoInputbox.ShowDialog
 
-        If DR = 1 Then
+        If DR = DialogResult.OK Then
             If P5_ReturnChar = "" Then
                 Return YOR
             Else
@@ -232,7 +231,7 @@ Module Pasoreji5_Kansu
 
         DR = F_NUMINPUTBOX.ShowDialog
 
-        If DR = 1 Then
+        If DR = DialogResult.OK Then
             If P5_ReturnChar = "" Then
                 Return YOR
             Else
