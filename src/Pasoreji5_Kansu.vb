@@ -245,15 +245,15 @@ Module Pasoreji5_Kansu
         End If
     End Function
     ''' <summary>
-    ''' 48 to 57 are the top-row digit keys and 96 to 105 are the keypad digits. For example, 53
-    ''' gives "5" and 99 gives "3". Any other key gives "".
+    ''' The top-row digit keys D0 to D9 and the keypad digits NumPad0 to NumPad9 give their digit.
+    ''' For example, D5 gives "5" and NumPad3 gives "3". Any other key gives "".
     ''' </summary>
     Friend Function P5_KeysHenkan(ByVal getkey As Integer)
         Select Case getkey
-            Case 48 To 57
-                Return (getkey - 48).ToString
-            Case 96 To 105
-                Return (getkey - 96).ToString
+            Case Keys.D0 To Keys.D9
+                Return (getkey - Keys.D0).ToString
+            Case Keys.NumPad0 To Keys.NumPad9
+                Return (getkey - Keys.NumPad0).ToString
             Case Else
                 Return ""
         End Select
@@ -290,7 +290,7 @@ Module Pasoreji5_Kansu
         Dim Sybu As New ArrayList
         Sybu.Clear()
 
-        Dim XX As P5_Sys_FileType
+        Dim FType As P5_Sys_FileType
         ' The folder must exist before File.Create runs, or creation throws. Calling this when
         ' the folder already exists does nothing.
         System.IO.Directory.CreateDirectory(P5_Sys_HozonPath)
