@@ -300,12 +300,12 @@ Module Pasoreji5_Kansu
         Sybu.Add(P5_Sys_FileType.TD)
         Sybu.Add(P5_Sys_FileType.QD)
 
-        For Each XX In Sybu
+        For Each FType In Sybu
             ' The existence check is what protects stored data, because File.Create empties
             ' any file that is already there.
-            If System.IO.File.Exists(P5_Sys_GetPath(XX)) = True Then
+            If System.IO.File.Exists(P5_Sys_GetPath(FType)) = True Then
             Else
-                P5_Sys_Create(P5_Sys_GetPath(XX))
+                P5_Sys_Create(P5_Sys_GetPath(FType))
             End If
 
         Next
