@@ -251,9 +251,9 @@ Public Class F_Zaiko_Shiire
                 ' record, giving one purchase per line.
                 For j As Integer = 0 To 3
                     If j = 3 Then
-                        WriteLine(1, _dt.AsEnumerable()(i)(j))
+                        WriteLine(1, _dt(i)(j))
                     Else
-                        Write(1, _dt.AsEnumerable()(i)(j))
+                        Write(1, _dt(i)(j))
                     End If
                 Next
             Next
